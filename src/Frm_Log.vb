@@ -263,11 +263,11 @@ Public Class Frm_Log
         Else
             ' Runs on the UI thread; the worker reaches it through Invoke.
             Lbl_BDosya.Text = Now() + "  Waiting File  " + CStr(Cls_DosyaDeneme) + vbCrLf + Tf.FullName
-            Pnl_DB.Visible = True
             Cls_Aktif = False
             Chk_Dosya.Checked = False
-            ' The timer is enabled last because unchecking Chk_Dosya raises CheckedChanged, which
-            ' turns the timer off.
+            ' The panel and the timer come last because unchecking Chk_Dosya raises
+            ' CheckedChanged, which hides the panel and turns the timer off.
+            Pnl_DB.Visible = True
             TMr_Kontrol.Enabled = True
         End If
     End Sub
