@@ -21,6 +21,7 @@ Public Class Frm_Main
 
     Private Sub DizinIzleToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles DizinIzleToolStripMenuItem.Click
         Dim frm As New Frm_DizinIncele
+        frm.DilYukle()
         frm.Show(Dck_1)
     End Sub
 

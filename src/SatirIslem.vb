@@ -123,6 +123,7 @@ Module SatirIslem
         Next
 
         Dim sfrm As New Frm_Log
+        sfrm.DilYukle()
 
 
         sfrm.DockPanel = Start.MainF.Dck_1
