@@ -320,8 +320,8 @@ Public Class Frm_Log
                 Satir.Cells(0).Value = Grd_Log.Rows(Grd_Log.Rows.Count - 1).Cells(0).Value + 1
             Catch ex As Exception
                 Dim ilkSira As Long = _ssayisi - Txt_MAxLog.Text + 1
-                ' A batch smaller than Max gives a negative value, which becomes 1.
-                If ilkSira < 0 Then
+                ' A batch smaller than Max gives zero or less, which becomes 1.
+                If ilkSira < 1 Then
                     ilkSira = 1
                 End If
                 Satir.Cells(0).Value = ilkSira
