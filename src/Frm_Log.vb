@@ -149,9 +149,11 @@ Public Class Frm_Log
 
     Private Sub KolonuHizalamasiYapToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles KolonuHizalamasiYapToolStripMenuItem.Click
         Dim Cd As New Frm_RenkSecimi
-        ' Cells(3) is the Bilgi column, which holds the log text. A selected row is required.
-        Cd.Txt_Kriter.Text = CStr(Grd_Log.SelectedRows(0).Cells(3).Value)
+        ' Cells(3) is the Bilgi column, which holds the log text. With no selected row the
+        ' criterion starts empty.
+        If Grd_Log.SelectedRows.Count > 0 Then Cd.Txt_Kriter.Text = CStr(Grd_Log.SelectedRows(0).Cells(3).Value)
         Cd.ShowDialog()
+        Cd.Dispose()
     End Sub
 
     Private Sub Chk_Dosya_MouseEnter(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Chk_Dosya.MouseEnter
@@ -159,7 +161,7 @@ Public Class Frm_Log
     End Sub
 
     Private Sub DeğeriPanoyaKopyalaToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles DeğeriPanoyaKopyalaToolStripMenuItem.Click
-        Clipboard.SetText(CStr(Grd_Log.SelectedRows(0).Cells(3).Value))
+        If Grd_Log.SelectedRows.Count > 0 Then Clipboard.SetText(CStr(Grd_Log.SelectedRows(0).Cells(3).Value))
     End Sub
 
     Private Sub TümSatırıPanoyaKopyalaToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TümSatırıPanoyaKopyalaToolStripMenuItem.Click
@@ -186,7 +188,8 @@ Public Class Frm_Log
 
 
     ''' <summary>
-    ''' Worker thread for T_Takip; a new one is created on each Basla call.
+    ''' Worker thread for T_Takip; a new one is created on each Basla call, and an older one ends
+    ''' after its current pass.
     ''' </summary>
     Dim Takip As Thread
 
@@ -211,6 +214,7 @@ Public Class Frm_Log
 
     Public Sub SonErisimBilgileri()
         Try
+            Tf.Refresh()
             Dim bilgi As String
             bilgi = "File Name : " + Tf.FullName
             bilgi = bilgi + vbCr & "Name :" + Tf.Name
@@ -226,7 +230,8 @@ Public Class Frm_Log
     End Sub
     ''' <summary>
     ''' Runs on the worker thread and polls the file every 200 ms until Cls_Aktif is cleared.
-    ''' Closing the form or unchecking Chk_Dosya ends it after the current pass.
+    ''' Closing the form, unchecking Chk_Dosya or a newer worker from Basla ends it after the current
+    ''' pass.
     ''' </summary>
     Public Sub T_Takip()
         Dim Toplamsatir As Long = 0
@@ -245,15 +250,14 @@ Public Class Frm_Log
                     Dosya.DosyaSonboyut = 0
                 End If
                 SatirIslem.SonIslenenDosya(Dosya.DosyaTamYol)
+                ' DosyaOku moves the offset to where its read ended, so the next pass starts there;
+                ' a file that cannot be read now keeps its offset and is tried again.
                 Dim Sn As String() = SatirIslem.DosyaOku(Dosya.DosyaTamYol, Dosya.DosyaSonboyut)
-                ' The length is stored only after the read, so the next pass starts where this one
-                ' ended.
-                Dosya.DosyaSonboyut = NFile.Length
-                Toplamsatir += Sn.Length
+                If Not Sn Is Nothing Then Toplamsatir += Sn.Length
                 SatirEkle(Sn)
             End If
             Thread.Sleep(200)
-        Loop While Cls_Aktif
+        Loop While Cls_Aktif And Takip Is Thread.CurrentThread
     End Sub
     Public Delegate Sub DosyaBulunamadi1()
     Public Sub DosyaBulunamadi()
@@ -296,8 +300,13 @@ Public Class Frm_Log
         ' Invoke blocks the worker until the row is added on the UI thread.
         If Grd_Log.InvokeRequired Then
             Dim d As New ItemEkle1(AddressOf ItemEkle)
-            Grd_Log.Invoke(d, New Object() {str, yazistil, _ssayisi})
-        Else
+            Try
+                Grd_Log.Invoke(d, New Object() {str, yazistil, _ssayisi})
+            Catch ex As InvalidOperationException
+                ' The form was closed while this row was on its way (ObjectDisposedException is one
+                ' of these).
+            End Try
+        ElseIf Not IsDisposed Then
             Dim Satir As DataGridViewRow = New DataGridViewRow
             Dim Cell_Mesaj = New DataGridViewTextBoxCell()
             Dim Cell_İmg = New DataGridViewImageCell()

@@ -53,7 +53,7 @@ Module SatirIslem
     End Function
 
 
-    Public Function DosyaOku(ByVal Dosya As String, ByVal nerden As Double) As String()
+    Public Function DosyaOku(ByVal Dosya As String, ByRef nerden As Double) As String()
         Try
             Dim sr As New System.IO.StreamReader(New System.IO.FileStream(Dosya, IO.FileMode.Open, IO.FileAccess.Read))
 
@@ -63,6 +63,8 @@ Module SatirIslem
             ' Splits on CR+LF only, so a file with LF-only endings comes back as one element.
             Dim sarr() As String = Split(sr.ReadToEnd, vbNewLine)
             DosyaOku = sarr
+            ' nerden comes back as the offset where this read ended.
+            nerden = sr.BaseStream.Position
 
             sr.Close()
             sr = Nothing

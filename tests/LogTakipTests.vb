@@ -35,13 +35,31 @@ Public Class LogTakipTests
     End Sub
 
     <Test>
-    Public Sub ShrunkFileIsReadAgainFromTheStart()
+    Public Sub EachLineShowsOnceWhenTheFileShrinksGrowsOrIsHeldByItsWriter()
         Dim yol As String = Ortak.DosyaYaz("kisalan.log", "uzun bir satir", "bir satir daha")
         Dim frm As Frm_Log = Ortak.AcikLog(yol)
         Assert.IsTrue(Ortak.Bekle(Function() frm.Grd_Log.RowCount = 2))
         File.WriteAllText(yol, "yeni" & vbCrLf)
         Assert.IsTrue(Ortak.Bekle(Function() frm.Grd_Log.RowCount = 3))
         Assert.AreEqual("yeni", frm.Grd_Log.Rows(2).Cells(3).Value)
+
+        Dim yazici As Threading.Tasks.Task = Threading.Tasks.Task.Run(Sub()
+                                                                          For i As Integer = 1 To 200
+                                                                              File.AppendAllText(yol, "satir" & i & vbCrLf)
+                                                                          Next
+                                                                      End Sub)
+        Assert.IsTrue(Ortak.Bekle(Function() yazici.IsCompleted AndAlso CStr(frm.Grd_Log.Rows(frm.Grd_Log.RowCount - 1).Cells(3).Value) = "satir200"))
+        Ortak.Bekle(Function() False, 0.5)
+        Assert.AreEqual(203, frm.Grd_Log.RowCount)
+
+        Using tutan As New FileStream(yol, FileMode.Append, FileAccess.Write, FileShare.None)
+            Dim veri As Byte() = Text.Encoding.ASCII.GetBytes("tutulan" & vbCrLf)
+            tutan.Write(veri, 0, veri.Length)
+            tutan.Flush()
+            Ortak.Bekle(Function() False, 0.6)
+        End Using
+        Assert.IsTrue(Ortak.Bekle(Function() frm.Grd_Log.RowCount = 204))
+        Assert.AreEqual("tutulan", frm.Grd_Log.Rows(203).Cells(3).Value)
     End Sub
 
     <Test>
@@ -87,6 +105,20 @@ Public Class LogTakipTests
         Assert.AreEqual("geri geldi", frm.Grd_Log.Rows(2).Cells(3).Value)
         Assert.IsFalse(frm.Pnl_DB.Visible)
         Assert.IsTrue(frm.Chk_Dosya.Checked)
+
+        frm.Txt_MAxLog.Text = "5"
+        For i As Integer = 1 To 3
+            frm.Chk_Dosya.Checked = False
+            frm.Chk_Dosya.Checked = True
+        Next
+        For tur As Integer = 1 To 3
+            Dim son As String = "tur" & tur & " satir 3000"
+            File.AppendAllText(yol, String.Join(vbCrLf, Enumerable.Range(1, 3000).Select(Function(i) "tur" & tur & " satir " & i)) & vbCrLf)
+            Assert.IsTrue(Ortak.Bekle(Function() CStr(frm.Grd_Log.Rows(frm.Grd_Log.RowCount - 1).Cells(3).Value) = son))
+        Next
+        Ortak.Bekle(Function() False, 0.5)
+        ' One follower numbers 4 rows a batch (the empty piece after the last line counts in Max).
+        Assert.AreEqual(15, frm.Grd_Log.Rows(frm.Grd_Log.RowCount - 1).Cells(0).Value)
     End Sub
 
     <Test>
@@ -105,5 +137,27 @@ Public Class LogTakipTests
 
         frm.TümünüTemizleToolStripMenuItem.PerformClick()
         Assert.AreEqual(0, frm.Grd_Log.RowCount)
+        Clipboard.SetText("onceki")
+        frm.DeğeriPanoyaKopyalaToolStripMenuItem.PerformClick()
+        Assert.AreEqual("onceki", Clipboard.GetText())
+        Dim dlg As Frm_RenkSecimi = CType(Ortak.AcilanKapat(Sub() frm.KolonuHizalamasiYapToolStripMenuItem.PerformClick()), Frm_RenkSecimi)
+        Assert.AreEqual("", dlg.Txt_Kriter.Text)
+    End Sub
+
+    <Test>
+    Public Sub ClosingAFollowerWhileItAddsRowsLeavesTheProgramRunning()
+        Dim satirlar As String() = Enumerable.Range(1, 1900).Select(Function(i) "satir" & i).ToArray()
+        Dim frm As Frm_Log = Ortak.AcikLog(Ortak.DosyaYaz("kapanan.log", satirlar))
+        ' The form is closed between two rows of the first batch, as a click on its tab would.
+        Dim kapat As New Timer With {.Interval = 1}
+        AddHandler kapat.Tick, Sub()
+                                   If frm.Grd_Log.RowCount > 0 Then
+                                       kapat.Dispose()
+                                       frm.Close()
+                                   End If
+                               End Sub
+        kapat.Start()
+        Assert.IsTrue(Ortak.Bekle(Function() frm.IsDisposed))
+        Ortak.Bekle(Function() False, 1)
     End Sub
 End Class

@@ -37,16 +37,34 @@ Public Class Ortak
 
     ''' <summary>
     ''' Closes every document, which stops their followers, without ending the test run as
-    ''' GenelCikis does. Rows still on their way are let in first: a follower that adds a row to a
-    ''' closed form ends the process.
+    ''' GenelCikis does.
     ''' </summary>
     Public Shared Sub BelgeleriKapat()
-        Bekle(Function() False, 0.5)
         For Each belge As WeifenLuo.WinFormsUI.Docking.IDockContent In New List(Of WeifenLuo.WinFormsUI.Docking.IDockContent)(Start.MainF.Dck_1.Documents)
             belge.DockHandler.Close()
         Next
         Application.DoEvents()
     End Sub
+
+    ''' <summary>
+    ''' Runs the step and closes the window that it opens over the others (a message box or a
+    ''' dialog), which is handed back; Nothing when none opened.
+    ''' </summary>
+    Public Shared Function AcilanKapat(ByVal adim As Action) As Form
+        Dim acilan As Form = Nothing
+        Dim sayi As Integer = Application.OpenForms.Count
+        Dim zamanlayici As New Timer With {.Interval = 100}
+        AddHandler zamanlayici.Tick, Sub()
+                                         If Application.OpenForms.Count > sayi Then
+                                             acilan = Application.OpenForms(Application.OpenForms.Count - 1)
+                                             acilan.Close()
+                                         End If
+                                     End Sub
+        zamanlayici.Start()
+        adim()
+        zamanlayici.Dispose()
+        Return acilan
+    End Function
 
     Public Shared Function DosyaYaz(ByVal ad As String, ByVal ParamArray satirlar() As String) As String
         Dim yol As String = Path.Combine(Klasor, ad)
