@@ -24,7 +24,11 @@ Public Class Frm_DizinIncele
             SaveSetting(Application.ProductName, "Dizin", "SonDizin", Txt_Dizin.Text)
 
         Catch ex As Exception
-
+            ' A folder that cannot be watched unchecks the box and says why.
+            If Chk_Aktif.Checked Then
+                Chk_Aktif.Checked = False
+                MsgBox("Dizin izlenemiyor. Hata : " & ex.Message, MsgBoxStyle.Critical)
+            End If
         End Try
     End Sub
 
@@ -89,7 +93,8 @@ Public Class Frm_DizinIncele
         ' GetClipboardContent copies only the selected cells, so every cell is selected first.
         Grd_Dizin.SelectAll()
         Dim Content As DataObject = Grd_Dizin.GetClipboardContent()
-        Clipboard.SetDataObject(Content)
+        ' An empty table has nothing to copy.
+        If Not Content Is Nothing Then Clipboard.SetDataObject(Content)
     End Sub
 
     Private Sub Grd_Dizin_CellClick(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles Grd_Dizin.CellClick

@@ -47,6 +47,19 @@ Public Class DizinInceleTests
     End Sub
 
     <Test>
+    Public Sub AFolderThatIsNotThereIsRefusedAndAnEmptyTableCopiesNothing()
+        Dim frm As Frm_DizinIncele = IzleyiciAc(Path.Combine(Ortak.Klasor, "bos"))
+        frm.Txt_Dizin.Text = Path.Combine(Ortak.Klasor, "yok")
+        Dim mesaj As Form = Ortak.AcilanKapat(Sub() frm.Chk_Aktif.Checked = True)
+        Assert.IsNotNull(mesaj)
+        Assert.IsFalse(frm.Chk_Aktif.Checked)
+
+        Clipboard.SetText("onceki")
+        frm.TünümüPanoyaKopyalaToolStripMenuItem.PerformClick()
+        Assert.AreEqual("onceki", Clipboard.GetText())
+    End Sub
+
+    <Test>
     Public Sub PatternSubFoldersAndTheRowLimitDecideWhatIsListed()
         Dim dizin As String = Path.Combine(Ortak.Klasor, "suzulen")
         Dim frm As Frm_DizinIncele = IzleyiciAc(dizin)
