@@ -5,6 +5,7 @@ Public Class Frm_WEvents
     Dim Cls_Aktif As Boolean = False
     Dim Cls_ServerIsmi As String = String.Empty
     Dim Cls_Logismi As String = String.Empty
+    Dim Cls_Bekleme As Integer = 0
 
     Private Sub Frm_WEvents_FormClosing(ByVal sender As System.Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
         ' Clearing the flag ends the watcher loop after its current pause.
@@ -49,9 +50,9 @@ Public Class Frm_WEvents
             AneList = New C_EventLog
             AneList = logr.SonLogBilgisi(Cls_Logismi, Cls_ServerIsmi)
             If AneList Is Nothing = False Then
-                ' An entry is added only when its time, message and source all differ from the
-                ' last one added; a repeat of any one of them is skipped.
-                If AneList.Zaman <> Onceki.Zaman And AneList.Mesaj <> Onceki.Mesaj And AneList.Kaynak <> Onceki.Kaynak Then
+                ' An entry is added when its time, message or source differs from the last one
+                ' added; only a repeat of all three is skipped.
+                If AneList.Zaman <> Onceki.Zaman Or AneList.Mesaj <> Onceki.Mesaj Or AneList.Kaynak <> Onceki.Kaynak Then
                     Onceki.Zaman = AneList.Zaman
                     Onceki.Kaynak = AneList.Kaynak
                     Onceki.Tipi = AneList.Tipi
@@ -61,15 +62,20 @@ Public Class Frm_WEvents
 
                 End If
             End If
-            ' Pause in milliseconds, read from Txt_Ts on every pass.
-            Threading.Thread.Sleep(CInt(Txt_Ts.Text))
-        Loop Until Cls_Aktif = False
+            ' Pause in milliseconds, read from Txt_Ts by Baslat.
+            Threading.Thread.Sleep(Cls_Bekleme)
+        Loop Until Cls_Aktif = False Or Takip IsNot Thread.CurrentThread
     End Sub
     Sub Baslat()
+        ' A pause that is not a number of milliseconds leaves watching off.
+        If Not Integer.TryParse(Txt_Ts.Text, Cls_Bekleme) OrElse Cls_Bekleme < 0 Then
+            CheckBox1.Checked = False
+            Exit Sub
+        End If
         Takip = New System.Threading.Thread(AddressOf T_Takip)
         Cls_Aktif = True
-        ' The watcher reads server and log from these fields; the controls stay disabled while
-        ' watching.
+        ' The watcher reads server, log and pause from these fields; the controls stay disabled
+        ' while watching.
         Cls_ServerIsmi = Txt_Comp.Text
         Cls_Logismi = Cmb_ELog.Text
         Takip.Start()
@@ -120,8 +126,13 @@ Public Class Frm_WEvents
         ' the row is added.
         If Me.Grd_Log.InvokeRequired Then
             Dim d As New Ekle1(AddressOf Ekle)
-            Me.Grd_Log.Invoke(d, New Object() {a})
-        Else
+            Try
+                Me.Grd_Log.Invoke(d, New Object() {a})
+            Catch ex As InvalidOperationException
+                ' The form was closed while this entry was on its way (ObjectDisposedException is one
+                ' of these).
+            End Try
+        ElseIf Not IsDisposed Then
             Dim Satir As DataGridViewRow
             Dim Hucre1, Hucre3, Hucre4, Hucre5 As DataGridViewTextBoxCell
             Dim Hucre2 As DataGridViewImageCell

@@ -58,12 +58,21 @@ Public Class OlayGunluguTests
     <Test>
     Public Sub WatchingAddsEntriesWrittenWhileItWatches()
         Dim frm As Frm_WEvents = GoruntuleyiciAc()
+        frm.Txt_Ts.Text = ""
+        frm.CheckBox1.Checked = True
+        Ortak.Bekle(Function() False, 0.5)
+        Assert.IsFalse(frm.CheckBox1.Checked)
+        Assert.IsTrue(frm.Txt_Ts.Enabled)
+
         frm.Txt_Ts.Text = "100"
         frm.CheckBox1.Checked = True
         Assert.IsTrue(Ortak.Bekle(Function() frm.Grd_Log.RowCount = 1))
         EventLog.WriteEntry("KaynakA", "izlenirken yazildi", EventLogEntryType.Information)
         Assert.IsTrue(Ortak.Bekle(Function() frm.Grd_Log.RowCount = 2))
         Assert.AreEqual("izlenirken yazildi", frm.Grd_Log.Rows(1).Cells(4).Value)
+        EventLog.WriteEntry("KaynakA", "ayni kaynaktan", EventLogEntryType.Information)
+        Assert.IsTrue(Ortak.Bekle(Function() frm.Grd_Log.RowCount = 3))
+        Assert.AreEqual("ayni kaynaktan", frm.Grd_Log.Rows(2).Cells(4).Value)
         frm.CheckBox1.Checked = False
     End Sub
 End Class
