@@ -30,6 +30,9 @@ Public Class WindowsEventLogReader
             End If
 
         Next
+        For Each WindowsEventLog In WindowsEventLogs
+            WindowsEventLog.Dispose()
+        Next
         Return myListEventLog
     End Function
 
@@ -50,6 +53,7 @@ Public Class WindowsEventLogReader
 
         For Each EventLog In EventLogs
             logislery.Add(New C_LogIsimleri(EventLog.LogDisplayName))
+            EventLog.Dispose()
         Next
         Return logislery
     End Function
@@ -86,9 +90,15 @@ Public Class WindowsEventLogReader
             _logBilgisi.Zaman = EventLog.Entries.Item(EventLog.Entries.Count - 1).TimeGenerated
             _logBilgisi.Mesaj = EventLog.Entries.Item(EventLog.Entries.Count - 1).Message
             _logBilgisi.Kaynak = EventLog.Entries.Item(EventLog.Entries.Count - 1).Source
+            For Each EventLog In EventLogs
+                EventLog.Dispose()
+            Next
 
             Return _logBilgisi
         Else
+            For Each EventLog In EventLogs
+                EventLog.Dispose()
+            Next
             Return Nothing
         End If
     End Function
