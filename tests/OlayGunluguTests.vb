@@ -60,7 +60,6 @@ Public Class OlayGunluguTests
         Dim frm As Frm_WEvents = GoruntuleyiciAc()
         frm.Txt_Ts.Text = ""
         frm.CheckBox1.Checked = True
-        Ortak.Bekle(Function() False, 0.5)
         Assert.IsFalse(frm.CheckBox1.Checked)
         Assert.IsTrue(frm.Txt_Ts.Enabled)
 
