@@ -43,7 +43,7 @@ Partial Class Frm_DizinIncele
         Me.SeçiliÖğeyiLogIzlemedeAçToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem
         Me.Grp_Ozellik = New System.Windows.Forms.GroupBox
         Me.Pg1 = New System.Windows.Forms.PropertyGrid
-        Me.Islem = New System.Windows.Forms.DataGridViewTextBoxColumn
+        Me.Sira = New System.Windows.Forms.DataGridViewTextBoxColumn
         Me.Img = New System.Windows.Forms.DataGridViewImageColumn
         Me.IslemZamani = New System.Windows.Forms.DataGridViewTextBoxColumn
         Me.İşlem = New System.Windows.Forms.DataGridViewTextBoxColumn
@@ -197,7 +197,7 @@ Partial Class Frm_DizinIncele
         Me.Grd_Dizin.AutoSizeColumnsMode = System.Windows.Forms.DataGridViewAutoSizeColumnsMode.Fill
         Me.Grd_Dizin.BackgroundColor = System.Drawing.Color.Gainsboro
         Me.Grd_Dizin.ColumnHeadersHeightSizeMode = System.Windows.Forms.DataGridViewColumnHeadersHeightSizeMode.AutoSize
-        Me.Grd_Dizin.Columns.AddRange(New System.Windows.Forms.DataGridViewColumn() {Me.Islem, Me.Img, Me.IslemZamani, Me.İşlem, Me.Öğe})
+        Me.Grd_Dizin.Columns.AddRange(New System.Windows.Forms.DataGridViewColumn() {Me.Sira, Me.Img, Me.IslemZamani, Me.İşlem, Me.Öğe})
         Me.Grd_Dizin.ContextMenuStrip = Me.ContextMenuStrip1
         Me.Grd_Dizin.Dock = System.Windows.Forms.DockStyle.Fill
         Me.Grd_Dizin.Location = New System.Drawing.Point(0, 0)
@@ -260,10 +260,10 @@ Partial Class Frm_DizinIncele
         Me.Pg1.Size = New System.Drawing.Size(257, 409)
         Me.Pg1.TabIndex = 3
         '
-        'Islem
+        'Sira
         '
-        Me.Islem.HeaderText = "#"
-        Me.Islem.Name = "Islem"
+        Me.Sira.HeaderText = "#"
+        Me.Sira.Name = "Sira"
         '
         'Img
         '
@@ -332,7 +332,7 @@ Partial Class Frm_DizinIncele
     Friend WithEvents Pg1 As System.Windows.Forms.PropertyGrid
     Friend WithEvents ToolStripMenuItem2 As System.Windows.Forms.ToolStripSeparator
     Friend WithEvents SeçiliÖğeyiLogIzlemedeAçToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents Islem As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents Sira As System.Windows.Forms.DataGridViewTextBoxColumn
     Friend WithEvents Img As System.Windows.Forms.DataGridViewImageColumn
     Friend WithEvents IslemZamani As System.Windows.Forms.DataGridViewTextBoxColumn
     Friend WithEvents İşlem As System.Windows.Forms.DataGridViewTextBoxColumn

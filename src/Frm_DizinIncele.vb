@@ -132,9 +132,9 @@ Public Class Frm_DizinIncele
         Dil.LoadXmlFromFile(Application.StartupPath & "\dil.xml")
         Me.Text = Dil.Settings(SatirIslem.MDL_Dil).Item("MForm").Item(Me.Name.Replace("_", "")).Value
 
-        For Each Liste In Me.Controls
-            Liste.text = Dil.Settings(SatirIslem.MDL_Dil).Item("FDizin").Item(Liste.Name.Replace("_", "")).Value
-            For Each alt In Liste.controls
+        For Each ctr In Me.Controls
+            ctr.text = Dil.Settings(SatirIslem.MDL_Dil).Item("FDizin").Item(ctr.Name.Replace("_", "")).Value
+            For Each alt In ctr.controls
                 alt.text = Dil.Settings(SatirIslem.MDL_Dil).Item("FDizin").Item(alt.Name.Replace("_", "")).Value
             Next
         Next

@@ -22,7 +22,7 @@ Partial Class Frm_Log
         Me.components = New System.ComponentModel.Container
         Dim resources As System.ComponentModel.ComponentResourceManager = New System.ComponentModel.ComponentResourceManager(GetType(Frm_Log))
         Me.ContextMenuStrip1 = New System.Windows.Forms.ContextMenuStrip(Me.components)
-        Me.KolonuHizalamasiYapToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem
+        Me.RenkKriteriEkleToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem
         Me.DegisimZamaniniGosterToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem
         Me.ToolStripMenuItem1 = New System.Windows.Forms.ToolStripSeparator
         Me.DeğeriPanoyaKopyalaToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem
@@ -58,15 +58,15 @@ Partial Class Frm_Log
         '
         'ContextMenuStrip1
         '
-        Me.ContextMenuStrip1.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.KolonuHizalamasiYapToolStripMenuItem, Me.DegisimZamaniniGosterToolStripMenuItem, Me.ToolStripMenuItem1, Me.DeğeriPanoyaKopyalaToolStripMenuItem, Me.TümSatırıPanoyaKopyalaToolStripMenuItem, Me.ToolStripMenuItem2, Me.ArkaAlanRengiToolStripMenuItem, Me.ToolStripMenuItem3, Me.TümünüTemizleToolStripMenuItem})
+        Me.ContextMenuStrip1.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.RenkKriteriEkleToolStripMenuItem, Me.DegisimZamaniniGosterToolStripMenuItem, Me.ToolStripMenuItem1, Me.DeğeriPanoyaKopyalaToolStripMenuItem, Me.TümSatırıPanoyaKopyalaToolStripMenuItem, Me.ToolStripMenuItem2, Me.ArkaAlanRengiToolStripMenuItem, Me.ToolStripMenuItem3, Me.TümünüTemizleToolStripMenuItem})
         Me.ContextMenuStrip1.Name = "ContextMenuStrip1"
         Me.ContextMenuStrip1.Size = New System.Drawing.Size(241, 154)
         '
-        'KolonuHizalamasiYapToolStripMenuItem
+        'RenkKriteriEkleToolStripMenuItem
         '
-        Me.KolonuHizalamasiYapToolStripMenuItem.Name = "KolonuHizalamasiYapToolStripMenuItem"
-        Me.KolonuHizalamasiYapToolStripMenuItem.Size = New System.Drawing.Size(240, 22)
-        Me.KolonuHizalamasiYapToolStripMenuItem.Text = "Add Color Criteria"
+        Me.RenkKriteriEkleToolStripMenuItem.Name = "RenkKriteriEkleToolStripMenuItem"
+        Me.RenkKriteriEkleToolStripMenuItem.Size = New System.Drawing.Size(240, 22)
+        Me.RenkKriteriEkleToolStripMenuItem.Text = "Add Color Criteria"
         '
         'DegisimZamaniniGosterToolStripMenuItem
         '
@@ -283,7 +283,7 @@ Partial Class Frm_Log
 
     End Sub
     Friend WithEvents ContextMenuStrip1 As System.Windows.Forms.ContextMenuStrip
-    Friend WithEvents KolonuHizalamasiYapToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents RenkKriteriEkleToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents DegisimZamaniniGosterToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents GroupBox1 As System.Windows.Forms.GroupBox
     Friend WithEvents GroupBox2 As System.Windows.Forms.GroupBox

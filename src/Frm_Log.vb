@@ -147,7 +147,7 @@ Public Class Frm_Log
     End Sub
 
 
-    Private Sub KolonuHizalamasiYapToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles KolonuHizalamasiYapToolStripMenuItem.Click
+    Private Sub RenkKriteriEkleToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles RenkKriteriEkleToolStripMenuItem.Click
         Dim Cd As New Frm_RenkSecimi
         ' Cells(3) is the Bilgi column, which holds the log text. With no selected row the
         ' criterion starts empty.
@@ -308,18 +308,18 @@ Public Class Frm_Log
             End Try
         ElseIf Not IsDisposed Then
             Dim Satir As DataGridViewRow = New DataGridViewRow
-            Dim Cell_Mesaj = New DataGridViewTextBoxCell()
-            Dim Cell_İmg = New DataGridViewImageCell()
+            Dim Cell_Sira = New DataGridViewTextBoxCell()
+            Dim Cell_Img = New DataGridViewImageCell()
             Dim Cell_Zaman = New DataGridViewTextBoxCell()
             Dim Cell_Bilgi = New DataGridViewTextBoxCell()
-            SatirIslem.CellStil(Cell_Mesaj, yazistil)
+            SatirIslem.CellStil(Cell_Sira, yazistil)
             SatirIslem.CellStil(Cell_Zaman, yazistil)
             SatirIslem.CellStil(Cell_Bilgi, yazistil)
             If yazistil.ImgIndex <> -1 Then
-                Cell_İmg.Value = Start.MainF.img1.Images(yazistil.ImgIndex)
+                Cell_Img.Value = Start.MainF.img1.Images(yazistil.ImgIndex)
             End If
-            Satir.Cells.Add(Cell_Mesaj)
-            Satir.Cells.Add(Cell_İmg)
+            Satir.Cells.Add(Cell_Sira)
+            Satir.Cells.Add(Cell_Img)
             Satir.Cells.Add(Cell_Zaman)
             Satir.Cells.Add(Cell_Bilgi)
             ' The row number continues from the last row. On an empty grid, Rows(-1) throws and

@@ -140,7 +140,7 @@ Public Class LogTakipTests
         Clipboard.SetText("onceki")
         frm.DeğeriPanoyaKopyalaToolStripMenuItem.PerformClick()
         Assert.AreEqual("onceki", Clipboard.GetText())
-        Dim dlg As Frm_RenkSecimi = CType(Ortak.AcilanKapat(Sub() frm.KolonuHizalamasiYapToolStripMenuItem.PerformClick()), Frm_RenkSecimi)
+        Dim dlg As Frm_RenkSecimi = CType(Ortak.AcilanKapat(Sub() frm.RenkKriteriEkleToolStripMenuItem.PerformClick()), Frm_RenkSecimi)
         Assert.AreEqual("", dlg.Txt_Kriter.Text)
     End Sub
 
