@@ -43,21 +43,21 @@ Public Class Frm_DizinIncele
         Pg1.SelectedObject = FI
 
         Dim GRow As New DataGridViewRow
-        Dim gl, gt, gd, bd As DataGridViewTextBoxCell
-        Dim gi As DataGridViewImageCell
+        Dim Cell_Sira, Cell_Zaman, Cell_Islem, Cell_Oge As DataGridViewTextBoxCell
+        Dim Cell_Img As DataGridViewImageCell
 
-        gl = New DataGridViewTextBoxCell
-        gi = New DataGridViewImageCell
-        gt = New DataGridViewTextBoxCell
-        gd = New DataGridViewTextBoxCell
-        bd = New DataGridViewTextBoxCell
+        Cell_Sira = New DataGridViewTextBoxCell
+        Cell_Img = New DataGridViewImageCell
+        Cell_Zaman = New DataGridViewTextBoxCell
+        Cell_Islem = New DataGridViewTextBoxCell
+        Cell_Oge = New DataGridViewTextBoxCell
 
         ' Cells must follow the column order: #, the hidden image, Time, Process, Item.
-        GRow.Cells.Add(gl)
-        GRow.Cells.Add(gi)
-        GRow.Cells.Add(gt)
-        GRow.Cells.Add(gd)
-        GRow.Cells.Add(bd)
+        GRow.Cells.Add(Cell_Sira)
+        GRow.Cells.Add(Cell_Img)
+        GRow.Cells.Add(Cell_Zaman)
+        GRow.Cells.Add(Cell_Islem)
+        GRow.Cells.Add(Cell_Oge)
 
 
         GRow.Cells(0).Value = Grd_Dizin.RowCount

@@ -282,15 +282,15 @@ Public Class Frm_Log
     ''' </summary>
     Public Sub SatirEkle(ByVal veri() As String)
         If Not veri Is Nothing Then
-            Dim _Etitycount As Long = 0
+            Dim ilkSatirNo As Long = 0
             If veri.Length > Txt_MAxLog.Text Then
-                _Etitycount = CLng(veri.Length - Txt_MAxLog.Text)
+                ilkSatirNo = CLng(veri.Length - Txt_MAxLog.Text)
             End If
-            For satirNo = _Etitycount To veri.Length - 1
-                Dim Syzst As Cls_SatirOZellik = New Cls_SatirOZellik
+            For satirNo = ilkSatirNo To veri.Length - 1
+                Dim yazistil As Cls_SatirOZellik = New Cls_SatirOZellik
                 If veri(satirNo) <> "" Then
-                    Syzst = SatirIslem.KriterBul(veri(satirNo))
-                    ItemEkle(veri(satirNo), Syzst, veri.Length)
+                    yazistil = SatirIslem.KriterBul(veri(satirNo))
+                    ItemEkle(veri(satirNo), yazistil, veri.Length)
                 End If
             Next
         End If

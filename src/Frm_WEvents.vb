@@ -45,19 +45,19 @@ Public Class Frm_WEvents
         Dim logr As New WindowsEventLogReader
 
         Dim Onceki As New C_EventLog
-        Dim AneList As C_EventLog
+        Dim SonKayit As C_EventLog
         Do
-            AneList = New C_EventLog
-            AneList = logr.SonLogBilgisi(Cls_Logismi, Cls_ServerIsmi)
-            If AneList Is Nothing = False Then
+            SonKayit = New C_EventLog
+            SonKayit = logr.SonLogBilgisi(Cls_Logismi, Cls_ServerIsmi)
+            If SonKayit Is Nothing = False Then
                 ' An entry is added when its time, message or source differs from the last one
                 ' added; only a repeat of all three is skipped.
-                If AneList.Zaman <> Onceki.Zaman Or AneList.Mesaj <> Onceki.Mesaj Or AneList.Kaynak <> Onceki.Kaynak Then
-                    Onceki.Zaman = AneList.Zaman
-                    Onceki.Kaynak = AneList.Kaynak
-                    Onceki.Tipi = AneList.Tipi
-                    Onceki.Mesaj = AneList.Mesaj
-                    Ekle(AneList)
+                If SonKayit.Zaman <> Onceki.Zaman Or SonKayit.Mesaj <> Onceki.Mesaj Or SonKayit.Kaynak <> Onceki.Kaynak Then
+                    Onceki.Zaman = SonKayit.Zaman
+                    Onceki.Kaynak = SonKayit.Kaynak
+                    Onceki.Tipi = SonKayit.Tipi
+                    Onceki.Mesaj = SonKayit.Mesaj
+                    Ekle(SonKayit)
 
 
                 End If

@@ -39,7 +39,7 @@ Public Class WindowsEventLogReader
 
     Public Function LogKayitIsimleriniBul(Optional ByVal _serverismi As String = "") As List(Of C_LogIsimleri)
 
-        Dim logislery As New List(Of C_LogIsimleri)
+        Dim logIsimleri As New List(Of C_LogIsimleri)
         Dim EventLogs() As EventLog
         Dim EventLog As EventLog
 
@@ -52,10 +52,10 @@ Public Class WindowsEventLogReader
 
 
         For Each EventLog In EventLogs
-            logislery.Add(New C_LogIsimleri(EventLog.LogDisplayName))
+            logIsimleri.Add(New C_LogIsimleri(EventLog.LogDisplayName))
             EventLog.Dispose()
         Next
-        Return logislery
+        Return logIsimleri
     End Function
 
     Public Function SonLogBilgisi(ByVal _LogName As String, Optional ByVal _serverismi As String = "") As C_EventLog
