@@ -1,6 +1,5 @@
 Imports System.IO
 Imports System.threading
-Imports System.Data
 
 Public Class Frm_Log
     Public Class DosyaBilgileri
@@ -117,7 +116,6 @@ Public Class Frm_Log
         Grd_Log.Font = Fnt_1.Font
     End Sub
 
-    Dim Cls_Tarih As Boolean = True
     Dim Cls_Start As Boolean = True
     Private Sub Chk_Dosya_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Chk_Dosya.CheckedChanged
         TMr_Kontrol.Enabled = False
@@ -130,7 +128,6 @@ Public Class Frm_Log
         End If
     End Sub
 
-    Dim Cls_Degisim As Boolean = False
     ''' <summary>
     ''' Keeps the newest row selected and scrolled into view. With a single row, Count - 2 is -1,
     ''' and On Error Resume Next skips that line.
@@ -184,7 +181,6 @@ Public Class Frm_Log
 
     Dim Dosya As DosyaBilgileri
     Dim Tf As FileInfo
-    Dim dt As DataTable
 
 
     ''' <summary>
@@ -195,8 +191,6 @@ Public Class Frm_Log
 
     Public Sub Basla()
         TMr_Kontrol.Enabled = False
-        dt = New DataTable
-        dt = CType(Grd_Log.DataSource, DataTable)
         ' Dosya is created once, so the last read size survives a restart after the file went
         ' missing.
         If Dosya Is Nothing Then
@@ -234,7 +228,6 @@ Public Class Frm_Log
     ''' pass.
     ''' </summary>
     Public Sub T_Takip()
-        Dim Toplamsatir As Long = 0
         Do
             Dim NFile As New FileInfo(Dosya.DosyaTamYol)
             ' A missing file ends this thread and hands over to TMr_Kontrol, which retries every
@@ -253,7 +246,6 @@ Public Class Frm_Log
                 ' DosyaOku moves the offset to where its read ended, so the next pass starts there;
                 ' a file that cannot be read now keeps its offset and is tried again.
                 Dim Sn As String() = SatirIslem.DosyaOku(Dosya.DosyaTamYol, Dosya.DosyaSonboyut)
-                If Not Sn Is Nothing Then Toplamsatir += Sn.Length
                 SatirEkle(Sn)
             End If
             Thread.Sleep(200)
@@ -287,7 +279,7 @@ Public Class Frm_Log
                 ilkSatirNo = CLng(veri.Length - Txt_MAxLog.Text)
             End If
             For satirNo = ilkSatirNo To veri.Length - 1
-                Dim yazistil As Cls_SatirOZellik = New Cls_SatirOZellik
+                Dim yazistil As Cls_SatirOZellik
                 If veri(satirNo) <> "" Then
                     yazistil = SatirIslem.KriterBul(veri(satirNo))
                     ItemEkle(veri(satirNo), yazistil, veri.Length)

@@ -47,7 +47,6 @@ Public Class Frm_WEvents
         Dim Onceki As New C_EventLog
         Dim SonKayit As C_EventLog
         Do
-            SonKayit = New C_EventLog
             SonKayit = logr.SonLogBilgisi(Cls_Logismi, Cls_ServerIsmi)
             If SonKayit Is Nothing = False Then
                 ' An entry is added when its time, message or source differs from the last one
@@ -83,7 +82,7 @@ Public Class Frm_WEvents
     Sub LoglariBul(Optional ByVal serverismi As String = "")
         Try
             Cmb_ELog.Items.Clear()
-            Dim LogIsmiList As New List(Of C_LogIsimleri)
+            Dim LogIsmiList As List(Of C_LogIsimleri)
 
 
             Dim logr As New WindowsEventLogReader
@@ -107,7 +106,6 @@ Public Class Frm_WEvents
         Dim Log As List(Of C_EventLog)
         Dim logr As New WindowsEventLogReader
 
-        Log = New List(Of C_EventLog)
         Log = logr.ListEventLog(_Logname, _server)
 
         ' Walks the newest 100 entries, newest first. With fewer entries the index goes negative
@@ -164,9 +162,7 @@ Public Class Frm_WEvents
                 ' Catch starts at 1.
                 Satir.Cells(0).Value = Grd_Log.Rows(Grd_Log.Rows.Count - 1).Cells(0).Value + 1
             Catch ex As Exception
-                Dim Deger As Long = 0
-                If Deger <= 0 Then Deger = 1
-                Satir.Cells(0).Value = Deger
+                Satir.Cells(0).Value = 1
             End Try
             Satir.Cells(2).Value = a.Kaynak
             Satir.Cells(3).Value = a.Zaman

@@ -61,8 +61,7 @@ Module SatirIslem
             ' nerden is a byte offset into the file.
             sr.BaseStream.Seek(CLng(nerden), IO.SeekOrigin.Current)
             ' Splits on CR+LF only, so a file with LF-only endings comes back as one element.
-            Dim sarr() As String = Split(sr.ReadToEnd, vbNewLine)
-            DosyaOku = sarr
+            DosyaOku = Split(sr.ReadToEnd, vbNewLine)
             ' nerden comes back as the offset where this read ended.
             nerden = sr.BaseStream.Position
 

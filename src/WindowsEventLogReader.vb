@@ -23,8 +23,7 @@ Public Class WindowsEventLogReader
             ' back empty.
             If WindowsEventLog.LogDisplayName = logismi Then
                 For Each Er_WindowsEventLog In WindowsEventLog.Entries
-                    myListEventLog.Add(New C_EventLog(Er_WindowsEventLog.Source, (Er_WindowsEventLog.TimeGenerated).ToString, Er_WindowsEventLog.Message, CInt(Er_WindowsEventLog.EntryType)))
-                    Er_WindowsEventLog = Nothing
+                    myListEventLog.Add(New C_EventLog(Er_WindowsEventLog.Source, Er_WindowsEventLog.TimeGenerated, Er_WindowsEventLog.Message, CInt(Er_WindowsEventLog.EntryType)))
                 Next
                 Exit For
             End If
@@ -61,8 +60,6 @@ Public Class WindowsEventLogReader
     Public Function SonLogBilgisi(ByVal _LogName As String, Optional ByVal _serverismi As String = "") As C_EventLog
         Dim EventLogs() As EventLog
         Dim EventLog As EventLog
-        Dim laLogBilgisi As String = String.Empty
-        Dim Er_EventLogEntry As EventLogEntry
 
         If _serverismi = "" Or _serverismi = "local" Then
             EventLogs = EventLog.GetEventLogs
