@@ -57,9 +57,8 @@ Module SatirIslem
         Try
             Dim sr As New System.IO.StreamReader(New System.IO.FileStream(Dosya, IO.FileMode.Open, IO.FileAccess.Read))
 
-            ' On a freshly opened stream, seeking from Current equals seeking from the start, so
             ' nerden is a byte offset into the file.
-            sr.BaseStream.Seek(CLng(nerden), IO.SeekOrigin.Current)
+            sr.BaseStream.Seek(CLng(nerden), IO.SeekOrigin.Begin)
             ' Splits on CR+LF only, so a file with LF-only endings comes back as one element.
             DosyaOku = Split(sr.ReadToEnd, vbNewLine)
             ' nerden comes back as the offset where this read ended.
