@@ -21,14 +21,14 @@ Partial Class Frm_WEvents
     Private Sub InitializeComponent()
         Dim resources As System.ComponentModel.ComponentResourceManager = New System.ComponentModel.ComponentResourceManager(GetType(Frm_WEvents))
         Me.Grd_Log = New System.Windows.Forms.DataGridView
-        Me.Button1 = New System.Windows.Forms.Button
+        Me.Btn_Yenile = New System.Windows.Forms.Button
         Me.GroupBox1 = New System.Windows.Forms.GroupBox
-        Me.Button2 = New System.Windows.Forms.Button
+        Me.Btn_Goster = New System.Windows.Forms.Button
         Me.Txt_Comp = New System.Windows.Forms.TextBox
         Me.Label2 = New System.Windows.Forms.Label
         Me.Label1 = New System.Windows.Forms.Label
         Me.Txt_Ts = New System.Windows.Forms.TextBox
-        Me.CheckBox1 = New System.Windows.Forms.CheckBox
+        Me.Chk_Izle = New System.Windows.Forms.CheckBox
         Me.Cmb_ELog = New System.Windows.Forms.ComboBox
         Me.GroupBox2 = New System.Windows.Forms.GroupBox
         Me.Sira = New System.Windows.Forms.DataGridViewTextBoxColumn
@@ -58,24 +58,24 @@ Partial Class Frm_WEvents
         Me.Grd_Log.Size = New System.Drawing.Size(832, 411)
         Me.Grd_Log.TabIndex = 1
         '
-        'Button1
+        'Btn_Yenile
         '
-        Me.Button1.Location = New System.Drawing.Point(284, 16)
-        Me.Button1.Name = "Button1"
-        Me.Button1.Size = New System.Drawing.Size(68, 23)
-        Me.Button1.TabIndex = 2
-        Me.Button1.Text = "Refresh"
-        Me.Button1.UseVisualStyleBackColor = True
+        Me.Btn_Yenile.Location = New System.Drawing.Point(284, 16)
+        Me.Btn_Yenile.Name = "Btn_Yenile"
+        Me.Btn_Yenile.Size = New System.Drawing.Size(68, 23)
+        Me.Btn_Yenile.TabIndex = 2
+        Me.Btn_Yenile.Text = "Refresh"
+        Me.Btn_Yenile.UseVisualStyleBackColor = True
         '
         'GroupBox1
         '
-        Me.GroupBox1.Controls.Add(Me.Button2)
+        Me.GroupBox1.Controls.Add(Me.Btn_Goster)
         Me.GroupBox1.Controls.Add(Me.Txt_Comp)
         Me.GroupBox1.Controls.Add(Me.Label2)
         Me.GroupBox1.Controls.Add(Me.Label1)
-        Me.GroupBox1.Controls.Add(Me.Button1)
+        Me.GroupBox1.Controls.Add(Me.Btn_Yenile)
         Me.GroupBox1.Controls.Add(Me.Txt_Ts)
-        Me.GroupBox1.Controls.Add(Me.CheckBox1)
+        Me.GroupBox1.Controls.Add(Me.Chk_Izle)
         Me.GroupBox1.Controls.Add(Me.Cmb_ELog)
         Me.GroupBox1.Dock = System.Windows.Forms.DockStyle.Top
         Me.GroupBox1.Location = New System.Drawing.Point(0, 0)
@@ -85,14 +85,14 @@ Partial Class Frm_WEvents
         Me.GroupBox1.TabStop = False
         Me.GroupBox1.Text = "Widows Event Log"
         '
-        'Button2
+        'Btn_Goster
         '
-        Me.Button2.Location = New System.Drawing.Point(358, 16)
-        Me.Button2.Name = "Button2"
-        Me.Button2.Size = New System.Drawing.Size(68, 23)
-        Me.Button2.TabIndex = 5
-        Me.Button2.Text = "Show"
-        Me.Button2.UseVisualStyleBackColor = True
+        Me.Btn_Goster.Location = New System.Drawing.Point(358, 16)
+        Me.Btn_Goster.Name = "Btn_Goster"
+        Me.Btn_Goster.Size = New System.Drawing.Size(68, 23)
+        Me.Btn_Goster.TabIndex = 5
+        Me.Btn_Goster.Text = "Show"
+        Me.Btn_Goster.UseVisualStyleBackColor = True
         '
         'Txt_Comp
         '
@@ -130,16 +130,16 @@ Partial Class Frm_WEvents
         Me.Txt_Ts.TabIndex = 2
         Me.Txt_Ts.Text = "1000"
         '
-        'CheckBox1
+        'Chk_Izle
         '
-        Me.CheckBox1.Anchor = CType((System.Windows.Forms.AnchorStyles.Bottom Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
-        Me.CheckBox1.AutoSize = True
-        Me.CheckBox1.Location = New System.Drawing.Point(653, 21)
-        Me.CheckBox1.Name = "CheckBox1"
-        Me.CheckBox1.Size = New System.Drawing.Size(106, 17)
-        Me.CheckBox1.TabIndex = 1
-        Me.CheckBox1.Text = "Watch The Logs"
-        Me.CheckBox1.UseVisualStyleBackColor = True
+        Me.Chk_Izle.Anchor = CType((System.Windows.Forms.AnchorStyles.Bottom Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
+        Me.Chk_Izle.AutoSize = True
+        Me.Chk_Izle.Location = New System.Drawing.Point(653, 21)
+        Me.Chk_Izle.Name = "Chk_Izle"
+        Me.Chk_Izle.Size = New System.Drawing.Size(106, 17)
+        Me.Chk_Izle.TabIndex = 1
+        Me.Chk_Izle.Text = "Watch The Logs"
+        Me.Chk_Izle.UseVisualStyleBackColor = True
         '
         'Cmb_ELog
         '
@@ -203,16 +203,16 @@ Partial Class Frm_WEvents
 
     End Sub
     Friend WithEvents Grd_Log As System.Windows.Forms.DataGridView
-    Friend WithEvents Button1 As System.Windows.Forms.Button
+    Friend WithEvents Btn_Yenile As System.Windows.Forms.Button
     Friend WithEvents GroupBox1 As System.Windows.Forms.GroupBox
     Friend WithEvents Cmb_ELog As System.Windows.Forms.ComboBox
     Friend WithEvents Txt_Ts As System.Windows.Forms.TextBox
-    Friend WithEvents CheckBox1 As System.Windows.Forms.CheckBox
+    Friend WithEvents Chk_Izle As System.Windows.Forms.CheckBox
     Friend WithEvents GroupBox2 As System.Windows.Forms.GroupBox
     Friend WithEvents Label1 As System.Windows.Forms.Label
     Friend WithEvents Txt_Comp As System.Windows.Forms.TextBox
     Friend WithEvents Label2 As System.Windows.Forms.Label
-    Friend WithEvents Button2 As System.Windows.Forms.Button
+    Friend WithEvents Btn_Goster As System.Windows.Forms.Button
     Friend WithEvents Sira As System.Windows.Forms.DataGridViewTextBoxColumn
     Friend WithEvents Img As System.Windows.Forms.DataGridViewImageColumn
     Friend WithEvents Kaynak As System.Windows.Forms.DataGridViewTextBoxColumn

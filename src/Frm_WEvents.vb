@@ -24,19 +24,19 @@ Public Class Frm_WEvents
         Grd_Log.Columns.Item("Bilgi").AutoSizeMode = DataGridViewAutoSizeColumnMode.Fill
     End Sub
 
-    Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button1.Click
+    Private Sub Btn_Yenile_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Btn_Yenile.Click
         LoglariBul()
     End Sub
 
-    Private Sub CheckBox1_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles CheckBox1.CheckedChanged
-        Cls_Aktif = CheckBox1.Checked
-        Txt_Ts.Enabled = Not (CheckBox1.Checked)
-        Cmb_ELog.Enabled = Not (CheckBox1.Checked)
-        Txt_Comp.Enabled = Not (CheckBox1.Checked)
+    Private Sub Chk_Izle_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles Chk_Izle.CheckedChanged
+        Cls_Aktif = Chk_Izle.Checked
+        Txt_Ts.Enabled = Not (Chk_Izle.Checked)
+        Cmb_ELog.Enabled = Not (Chk_Izle.Checked)
+        Txt_Comp.Enabled = Not (Chk_Izle.Checked)
         If Cls_Aktif = True Then Baslat()
     End Sub
 
-    Private Sub Button2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button2.Click
+    Private Sub Btn_Goster_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Btn_Goster.Click
         LogGoster(Txt_Comp.Text, Cmb_ELog.Text)
 
     End Sub
@@ -68,7 +68,7 @@ Public Class Frm_WEvents
     Sub Baslat()
         ' A pause that is not a number of milliseconds leaves watching off.
         If Not Integer.TryParse(Txt_Ts.Text, Cls_Bekleme) OrElse Cls_Bekleme < 0 Then
-            CheckBox1.Checked = False
+            Chk_Izle.Checked = False
             Exit Sub
         End If
         Takip = New System.Threading.Thread(AddressOf T_Takip)

@@ -30,7 +30,7 @@ Public Class OlayGunluguTests
     <Test>
     Public Sub ShowListsTheNewestEntriesFirst()
         Dim frm As Frm_WEvents = GoruntuleyiciAc()
-        frm.Button2.PerformClick()
+        frm.Btn_Goster.PerformClick()
         Assert.AreEqual(3, frm.Grd_Log.RowCount)
         Assert.AreEqual("son kayit", frm.Grd_Log.Rows(0).Cells(4).Value)
         Assert.AreEqual("KaynakB", frm.Grd_Log.Rows(0).Cells(2).Value)
@@ -59,12 +59,12 @@ Public Class OlayGunluguTests
     Public Sub WatchingAddsEntriesWrittenWhileItWatches()
         Dim frm As Frm_WEvents = GoruntuleyiciAc()
         frm.Txt_Ts.Text = ""
-        frm.CheckBox1.Checked = True
-        Assert.IsFalse(frm.CheckBox1.Checked)
+        frm.Chk_Izle.Checked = True
+        Assert.IsFalse(frm.Chk_Izle.Checked)
         Assert.IsTrue(frm.Txt_Ts.Enabled)
 
         frm.Txt_Ts.Text = "100"
-        frm.CheckBox1.Checked = True
+        frm.Chk_Izle.Checked = True
         Assert.IsTrue(Ortak.Bekle(Function() frm.Grd_Log.RowCount = 1))
         EventLog.WriteEntry("KaynakA", "izlenirken yazildi", EventLogEntryType.Information)
         Assert.IsTrue(Ortak.Bekle(Function() frm.Grd_Log.RowCount = 2))
@@ -72,6 +72,6 @@ Public Class OlayGunluguTests
         EventLog.WriteEntry("KaynakA", "ayni kaynaktan", EventLogEntryType.Information)
         Assert.IsTrue(Ortak.Bekle(Function() frm.Grd_Log.RowCount = 3))
         Assert.AreEqual("ayni kaynaktan", frm.Grd_Log.Rows(2).Cells(4).Value)
-        frm.CheckBox1.Checked = False
+        frm.Chk_Izle.Checked = False
     End Sub
 End Class
